@@ -84,6 +84,7 @@ Partial Public Class frmTournament
 
             TextLine = LineInput(iFileNumber)
             iMachines = Val(TextLine.Substring(14, TextLine.Length - 14))
+            ReDim aPlayerName(iPlayers), aMachineName(iMachines), aScores(iMachines, iPlayers), aRank(iMachines, iPlayers), aTie(iMachines, iPlayers), aTotalRank(iPlayers), PlayerPoints(iPlayers), GamesCompleted(iPlayers), TotalScore(iPlayers), aPayoutDollars(iPlayers), aCustomScoringPoints(iPlayers)
 
             'DISCARD CASINO LINE
             TextLine = LineInput(iFileNumber)

@@ -226,7 +226,7 @@ Partial Public Class frmTournament
     Private Sub frmTournament_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
     End Sub
 
-    Private Sub frmTournament_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmTournament_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         InitializeApplication()
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class frmTournament
 
     Dim iPlayers, iMachines As Integer
     Dim aMachineName(), aPlayerName() As String
-    Public szTRNDirectory As String
+    Public szTRNDirectory As String = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\Arcade Tournament Manager Files\"
     Dim iComPort As Integer
     Dim bb As BetaBrite.Sign
 

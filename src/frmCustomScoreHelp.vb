@@ -1,0 +1,3 @@
+Public Class frmCustomScoreHelp
+
+End Class

@@ -1,0 +1,86 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs every test's steps on one UI thread, as the program runs, and answers the program's message
+' boxes and file dialogs as a user would.
+Module Ui
+    Public ReadOnly Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "/Arcade Tournament Manager Files/"
+    Public ReadOnly Example As String = Folder & "10-26-2010-Fenmenix's Example Tournament.trn"
+    ' The text of each message box shown during the last Run.
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Replies As New Queue(Of String)
+
+    Sub New()
+        Dim uiThread As New Thread(Sub()
+                                       For Each steps In Work.GetConsumingEnumerable()
+                                           steps()
+                                       Next
+                                   End Sub)
+        uiThread.IsBackground = True
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.Start()
+    End Sub
+
+    ' The program's main window, its default instance, as the program's own code reaches it.
+    Public ReadOnly Property MainWindow As ArcadeTournamentManager.frmTournament
+        Get
+            Return ArcadeTournamentManager.My.MyProject.Forms.frmTournament
+        End Get
+    End Property
+
+    ' Runs the steps on the UI thread. Each reply in turn closes the next dialog: the text of the
+    ' button to press, or for a file dialog the path to type into it. Unforeseen dialogs get OK.
+    Public Sub Run(steps As Action, ParamArray answers() As String)
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Shown.Clear()
+                         Replies.Clear()
+                         For Each answer In answers
+                             Replies.Enqueue(answer)
+                         Next
+                         Using clicker As New Windows.Forms.Timer With {.Interval = 100}
+                             AddHandler clicker.Tick, AddressOf Reply
+                             clicker.Start()
+                             Try
+                                 steps()
+                             Catch ex As Exception
+                                 failure = ex
+                             End Try
+                         End Using
+                         done.Set()
+                     End Sub)
+            If Not done.Wait(120000) Then Throw New TimeoutException("A dialog was left open.")
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Private Sub Reply(sender As Object, e As EventArgs)
+        Dim dialog As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+        If dialog Is Nothing Then Return
+        Dim answer As String = If(Replies.Count > 0, Replies.Dequeue(), "OK")
+        Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim buttons = Everything(dialog).OfType(Of Button)()
+        If message IsNot Nothing Then
+            Shown.Add(CStr(message.GetValue(dialog)))
+        ElseIf answer.Contains("/") Then
+            Everything(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
+            answer = buttons.First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").Text
+        End If
+        Dim pressed As Button = buttons.FirstOrDefault(Function(b) b.Text = answer)
+        If pressed Is Nothing Then dialog.Close() Else pressed.PerformClick()
+    End Sub
+
+    Private Iterator Function Everything(parent As Control) As IEnumerable(Of Control)
+        For Each child As Control In parent.Controls
+            Yield child
+            For Each grandchild In Everything(child)
+                Yield grandchild
+            Next
+        Next
+    End Function
+End Module
