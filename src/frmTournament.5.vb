@@ -405,7 +405,8 @@ Err_Error:
         End If
 
         Dim szTrnFileName As String
-        szTrnFileName = txtTourFile.Text
+        ' Forward slashes, as in a path picked in the open dialog under Mono, count as backslashes.
+        szTrnFileName = Replace(txtTourFile.Text, "/", "\")
         ' Repeatedly drops everything through the first backslash until only the file name
         ' remains, e.g. "C:\Tours\open.trn" becomes "open.trn".
         While InStr(szTrnFileName, "\") > 0

@@ -318,8 +318,9 @@ ErrHandler:
             Loop
             FileClose(13)
             FileClose(14)
-            RefreshTournament()
+            ' The message comes first, because the refresh clears the list and its selection.
             MsgBox(cbRemovePlayer.SelectedItem & " has been removed from the current tournament.")
+            RefreshTournament()
             cbRemovePlayer.ResetText()
         End If
         FormControls(True)

@@ -6,9 +6,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartMakesFolderCopiesExamplesAndOpensTheArgument()
         If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
-        ' The test host runs a shadow copy; the harness runs from the build folder, beside the examples.
-        Dim harnessPath As String = New Uri(GetType(Harness).Assembly.CodeBase).LocalPath
-        Dim start As New ProcessStartInfo("mono", """" & harnessPath & """ """ & Example & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Path.GetDirectoryName(harnessPath)}
+        Dim start As New ProcessStartInfo("mono", """" & BuildFolder & "ArcadeTournamentManager.Tests.exe"" """ & Example & """") With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = BuildFolder}
         Using program As Process = Process.Start(start)
             If Not program.WaitForExit(60000) Then program.Kill()
             Assert.Equal("Fenmenix's Example Tournament", program.StandardOutput.ReadToEnd().Trim())
@@ -21,8 +19,7 @@ Public Class StartTests
     <Fact>
     Public Sub OpenExistingTournamentFillsGridsLabelsAndLists()
         Run(Sub()
-                MainWindow.Show()
-                MainWindow.OpenExistingTournamentToolStripMenuItem.PerformClick()
+                OpenThroughFileMenu()
                 Assert.Equal("Fenmenix's Example Tournament", MainWindow.lblTourName.Text)
                 Assert.Equal("2010-10-26", MainWindow.lblTourDate.Text)
                 Assert.Equal(4, MainWindow.dgScores.Rows.Count)

@@ -1,4 +1,5 @@
 Imports System.Collections.Concurrent
+Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 
@@ -8,7 +9,33 @@ Imports System.Threading
 ' boxes and file dialogs as a user would.
 Module Ui
     Public ReadOnly Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "/Arcade Tournament Manager Files/"
+    ' The test host runs a shadow copy; the build folder holds the program, the examples and the harness.
+    Public ReadOnly BuildFolder As String = Path.GetDirectoryName(New Uri(GetType(Ui).Assembly.CodeBase).LocalPath) & "/"
     Public ReadOnly Example As String = Folder & "10-26-2010-Fenmenix's Example Tournament.trn"
+    Public ReadOnly Property SetupWindow As ArcadeTournamentManager.frmSetupNewTour
+        Get
+            Return ArcadeTournamentManager.My.MyProject.Forms.frmSetupNewTour
+        End Get
+    End Property
+
+    ' File, Open Existing Tournament in the main window; the path is the Run's next reply.
+    Public Sub OpenThroughFileMenu()
+        MainWindow.Show()
+        MainWindow.OpenExistingTournamentToolStripMenuItem.PerformClick()
+    End Sub
+
+    ' A fresh copy of the example tournament in the tournament folder, for a test to change.
+    Public Function CopyOfExample(name As String) As String
+        Directory.CreateDirectory(Folder)
+        File.Copy(BuildFolder & "10-26-2010-Fenmenix's Example Tournament.trn", Folder & name & ".trn", True)
+        Return Folder & name & ".trn"
+    End Function
+
+    ' Raises one of a control's events as the user's click or key would, through its protected On... method.
+    Public Sub Raise(target As Control, eventName As String, args As EventArgs)
+        target.GetType().GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     ' The text of each message box shown during the last Run.
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly Work As New BlockingCollection(Of Action)
