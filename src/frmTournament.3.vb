@@ -232,7 +232,8 @@ Partial Public Class frmTournament
                     ' Rank starts at last place and moves up one for each player with a strictly
                     ' worse nonzero comparison. Low-score games are ranked lower-is-better only in
                     ' linear mode; progressive and custom rank them higher-is-better. Example, 4
-                    ' players scoring 500, 300, 300, 0: ranks 1, 3, 3, 4 before the tie step.
+                    ' players scoring 500, 300, 300, 0: ranks 1, 3, 3, 4 before the tie step. A
+                    ' player with no score is worse on a low-score game too.
                     aRank(j, i) = iPlayers
                     TotalScore(i) = TotalScore(i) + aScores(j, i)
                     ' Only a score above zero counts as a game played.
@@ -242,7 +243,7 @@ Partial Public Class frmTournament
                         'CHECK IF GAME IS LOW SCORE FOR RANK GENERATION
                         If (IsLowScoreGame(aMachineName(j)) And rbLinearPoints.Checked = True) Then
 
-                            If aScores(j, i) < aScores(j, k) And aScores(j, i) <> 0 Then
+                            If (aScores(j, i) < aScores(j, k) Or aScores(j, k) = 0) And aScores(j, i) <> 0 Then
 
                                 aRank(j, i) = aRank(j, i) - 1
                             End If
@@ -394,28 +395,6 @@ Partial Public Class frmTournament
 
             End If
 
-            'FIND TOTAL RANK
-            For j = 1 To iMachines
-                For i = 1 To iPlayers
-                    k = 1
-                    ' Total rank starts at last place and moves up one per player with fewer
-                    ' points. On equal nonzero points it moves up one per player with a lower
-                    ' total score. A player with 0 points stays at rank iPlayers.
-                    aTotalRank(i) = iPlayers
-
-                    For k = 1 To iPlayers
-                        'TIE BREAK RULE BY POINTS - IF TIED POINTS THEN GO WITH HIGHER SCORE
-                        If PlayerPoints(i) = PlayerPoints(k) And PlayerPoints(i) <> 0 Then
-                            If TotalScore(i) > TotalScore(k) And TotalScore(i) <> 0 Then aTotalRank(i) = aTotalRank(i) - 1
-                        Else
-                            If PlayerPoints(i) > PlayerPoints(k) And PlayerPoints(i) <> 0 Then aTotalRank(i) = aTotalRank(i) - 1
-                        End If
-
-                    Next
-                Next
-            Next
-
-
             'CUSTOM SCORING FILE WRITES --------------------------------------------------------------------------------
             If rbCustomScoring.Checked = True Then
                 k = 1
@@ -460,6 +439,29 @@ Partial Public Class frmTournament
 
 
             End If
+
+
+            'FIND TOTAL RANK
+            ' Only now, when every mode, custom scoring included, has added its points.
+            For j = 1 To iMachines
+                For i = 1 To iPlayers
+                    k = 1
+                    ' Total rank starts at last place and moves up one per player with fewer
+                    ' points. On equal nonzero points it moves up one per player with a lower
+                    ' total score. A player with 0 points stays at rank iPlayers.
+                    aTotalRank(i) = iPlayers
+
+                    For k = 1 To iPlayers
+                        'TIE BREAK RULE BY POINTS - IF TIED POINTS THEN GO WITH HIGHER SCORE
+                        If PlayerPoints(i) = PlayerPoints(k) And PlayerPoints(i) <> 0 Then
+                            If TotalScore(i) > TotalScore(k) And TotalScore(i) <> 0 Then aTotalRank(i) = aTotalRank(i) - 1
+                        Else
+                            If PlayerPoints(i) > PlayerPoints(k) And PlayerPoints(i) <> 0 Then aTotalRank(i) = aTotalRank(i) - 1
+                        End If
+
+                    Next
+                Next
+            Next
 
 
             'Gather total payout

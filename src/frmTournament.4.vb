@@ -362,6 +362,7 @@ subExit:
             Exit Function
         End If
         i = 1
+        ScrollTimer1.Enabled = True
     End Function
     Public Function StopTicker()
         TickerTimer1.Enabled = False

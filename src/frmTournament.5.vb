@@ -568,6 +568,7 @@ Err_Error:
         End If
         ' Restarts the character scroll in ScrollTimer1 at the beginning of the new line.
         i = 1
+        ScrollTimer1.Enabled = True
     End Sub
 
     Private Sub ScrollTimer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScrollTimer1.Tick

@@ -26,10 +26,35 @@ Module Ui
 
     ' A fresh copy of the example tournament in the tournament folder, for a test to change.
     Public Function CopyOfExample(name As String) As String
-        Directory.CreateDirectory(Folder)
-        File.Copy(BuildFolder & "10-26-2010-Fenmenix's Example Tournament.trn", Folder & name & ".trn", True)
-        Return Folder & name & ".trn"
+        Return InFolder("10-26-2010-Fenmenix's Example Tournament.trn", name & ".trn")
     End Function
+
+    ' A fresh copy of a file of the build folder in the tournament folder, under the name given.
+    Public Function InFolder(source As String, name As String) As String
+        Directory.CreateDirectory(Folder)
+        File.Copy(BuildFolder & source, Folder & name, True)
+        Return Folder & name
+    End Function
+
+    Public ReadOnly Property Breakout As ArcadeTournamentManager.frmStandingsBreakout
+        Get
+            Return ArcadeTournamentManager.My.MyProject.Forms.frmStandingsBreakout
+        End Get
+    End Property
+
+    ' The values of one column of a grid, row by row.
+    Public Function Values(grid As DataGridView, column As Integer) As Object()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(column).Value).ToArray()
+    End Function
+
+    ' Lets the program's timers tick for a while, as the message loop would.
+    Public Sub Pump(milliseconds As Integer)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While watch.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
 
     ' Raises one of a control's events as the user's click or key would, through its protected On... method.
     Public Sub Raise(target As Control, eventName As String, args As EventArgs)
@@ -79,6 +104,13 @@ Module Ui
                                  failure = ex
                              End Try
                          End Using
+                         ' The next test starts with new windows and the options they open with.
+                         With ArcadeTournamentManager.My.MyProject.Forms
+                             .frmTournament = Nothing
+                             .frmStandingsBreakout = Nothing
+                             .frmSetupNewTour = Nothing
+                             .frmCustomScoreHelp = Nothing
+                         End With
                          done.Set()
                      End Sub)
             If Not done.Wait(120000) Then Throw New TimeoutException("A dialog was left open.")
