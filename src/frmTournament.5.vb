@@ -10,7 +10,7 @@ Imports System.IO
 Partial Public Class frmTournament
     Inherits System.Windows.Forms.Form
 
-    Dim CurrentVersion As String
+    Dim CurrentVersion As String = System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
 
     Dim iScrollIndex As Integer
     Dim bScrollDown As Boolean

@@ -1222,7 +1222,6 @@ Partial Class frmTournament
         '
         'bSecondaryBetaBriteHelp
         '
-        Me.bSecondaryBetaBriteHelp.Enabled = False
         Me.bSecondaryBetaBriteHelp.Location = New System.Drawing.Point(239, 5)
         Me.bSecondaryBetaBriteHelp.Name = "bSecondaryBetaBriteHelp"
         Me.bSecondaryBetaBriteHelp.Size = New System.Drawing.Size(21, 20)

@@ -47,6 +47,15 @@ Module Ui
         Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(column).Value).ToArray()
     End Function
 
+    ' Runs a step that ends by handing a file or link to the desktop. Where no desktop takes it, as
+    ' under Mono here, Process.Start refuses it; either way it was handed over.
+    Public Sub HandsOver(stepThatOpens As Action)
+        Try
+            stepThatOpens()
+        Catch refused As ComponentModel.Win32Exception When refused.StackTrace.Contains("System.Diagnostics.Process.Start")
+        End Try
+    End Sub
+
     ' Lets the program's timers tick for a while, as the message loop would.
     Public Sub Pump(milliseconds As Integer)
         Dim watch As Stopwatch = Stopwatch.StartNew()
@@ -129,6 +138,9 @@ Module Ui
         ElseIf answer.Contains("/") Then
             Everything(dialog).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
             answer = buttons.First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").Text
+        Else
+            ' An input box: the text it offers is kept too.
+            Shown.AddRange(Everything(dialog).OfType(Of TextBox)().Select(Function(box) box.Text))
         End If
         Dim pressed As Button = buttons.FirstOrDefault(Function(b) b.Text = answer)
         If pressed Is Nothing Then dialog.Close() Else pressed.PerformClick()
