@@ -12,11 +12,6 @@ Module Ui
     ' The test host runs a shadow copy; the build folder holds the program, the examples and the harness.
     Public ReadOnly BuildFolder As String = Path.GetDirectoryName(New Uri(GetType(Ui).Assembly.CodeBase).LocalPath) & "/"
     Public ReadOnly Example As String = Folder & "10-26-2010-Fenmenix's Example Tournament.trn"
-    Public ReadOnly Property SetupWindow As ArcadeTournamentManager.frmSetupNewTour
-        Get
-            Return ArcadeTournamentManager.My.MyProject.Forms.frmSetupNewTour
-        End Get
-    End Property
 
     ' File, Open Existing Tournament in the main window; the path is the Run's next reply.
     Public Sub OpenThroughFileMenu()
@@ -35,12 +30,6 @@ Module Ui
         File.Copy(BuildFolder & source, Folder & name, True)
         Return Folder & name
     End Function
-
-    Public ReadOnly Property Breakout As ArcadeTournamentManager.frmStandingsBreakout
-        Get
-            Return ArcadeTournamentManager.My.MyProject.Forms.frmStandingsBreakout
-        End Get
-    End Property
 
     ' The values of one column of a grid, row by row.
     Public Function Values(grid As DataGridView, column As Integer) As Object()
@@ -70,7 +59,7 @@ Module Ui
         target.GetType().GetMethod("On" & eventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
-    ' The text of each message box shown during the last Run.
+    ' The text of each message box, and each input box's offer, shown during the last Run.
     Public ReadOnly Shown As New List(Of String)
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private ReadOnly Replies As New Queue(Of String)
@@ -86,10 +75,22 @@ Module Ui
         uiThread.Start()
     End Sub
 
-    ' The program's main window, its default instance, as the program's own code reaches it.
+    ' The program's windows, their default instances, as the program's own code reaches them.
     Public ReadOnly Property MainWindow As ArcadeTournamentManager.frmTournament
         Get
             Return ArcadeTournamentManager.My.MyProject.Forms.frmTournament
+        End Get
+    End Property
+
+    Public ReadOnly Property SetupWindow As ArcadeTournamentManager.frmSetupNewTour
+        Get
+            Return ArcadeTournamentManager.My.MyProject.Forms.frmSetupNewTour
+        End Get
+    End Property
+
+    Public ReadOnly Property Breakout As ArcadeTournamentManager.frmStandingsBreakout
+        Get
+            Return ArcadeTournamentManager.My.MyProject.Forms.frmStandingsBreakout
         End Get
     End Property
 
