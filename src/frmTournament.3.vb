@@ -230,8 +230,8 @@ Partial Public Class frmTournament
                 For i = 1 To iPlayers
                     k = 1
                     ' Rank starts at last place and moves up one for each player with a strictly
-                    ' worse nonzero comparison. Low-score games are ranked lower-is-better only in
-                    ' linear mode; progressive and custom rank them higher-is-better. Example, 4
+                    ' worse nonzero comparison. Low-score games are ranked lower-is-better in every
+                    ' scoring mode. Example, 4
                     ' players scoring 500, 300, 300, 0: ranks 1, 3, 3, 4 before the tie step. A
                     ' player with no score is worse on a low-score game too.
                     aRank(j, i) = iPlayers
@@ -241,7 +241,7 @@ Partial Public Class frmTournament
 
                     For k = 1 To iPlayers
                         'CHECK IF GAME IS LOW SCORE FOR RANK GENERATION
-                        If (IsLowScoreGame(aMachineName(j)) And rbLinearPoints.Checked = True) Then
+                        If (IsLowScoreGame(aMachineName(j))) Then
 
                             If (aScores(j, i) < aScores(j, k) Or aScores(j, k) = 0) And aScores(j, i) <> 0 Then
 

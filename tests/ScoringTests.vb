@@ -7,7 +7,8 @@ Public Class ScoringTests
     Private ReadOnly Ties As String = InFolder("Ties.trn", "Ties.trn")
 
     ' JOBS 6: Linear, IFPA and Custom scoring from the Options tab, each refreshed by its button:
-    ' per-machine points with ties and zeros, totals, and total ranks broken by total score.
+    ' per-machine points with ties and zeros, the lowest result first on a low-score machine in
+    ' every mode, totals, and total ranks broken by total score.
     <Fact>
     Public Sub ScoringModesGivePointsTotalsAndRanks()
         Dim tcs As String = InFolder("Short.tcs", "Short.tcs")
@@ -22,14 +23,14 @@ Public Class ScoringTests
                     .rbProgressivePoints.PerformClick()
                     .Button2.PerformClick()
                     Assert.Equal(New Object() {100, 90, 90, 83, 84}, Values(.dgPoints, 1))
-                    Assert.Equal(New Object() {90, 85, 83, 85, 100}, Values(.dgPoints, 2))
-                    Assert.Equal(New Object() {"Ann", "Eve", "Ben", "Cal", "Dee"}, Values(.dgStandings, 0))
-                    Assert.Equal(New Object() {190, 184, 175, 173, 168}, Values(.dgStandings, 1))
+                    Assert.Equal(New Object() {85, 100, 83, 100, 84}, Values(.dgPoints, 2))
+                    Assert.Equal(New Object() {"Ben", "Ann", "Dee", "Cal", "Eve"}, Values(.dgStandings, 0))
+                    Assert.Equal(New Object() {190, 185, 183, 173, 168}, Values(.dgStandings, 1))
                     .rbCustomScoring.PerformClick()
                     .Button2.PerformClick()
                     Assert.Equal(New Object() {10, 6, 6, 0, 0}, Values(.dgPoints, 1))
-                    Assert.Equal(New Object() {6, 0, 0, 0, 10}, Values(.dgPoints, 2))
-                    Assert.Equal(New Object() {"Ann", "Eve", "Ben", "Cal", "Dee"}, Values(Breakout.dgStandingsBreakout, 1))
+                    Assert.Equal(New Object() {0, 10, 0, 10, 0}, Values(.dgPoints, 2))
+                    Assert.Equal(New Object() {"Ben", "Ann", "Dee", "Cal", "Eve"}, Values(Breakout.dgStandingsBreakout, 1))
                     Assert.Equal(New Object() {1, 2, 3, 4, 5}, Values(Breakout.dgStandingsBreakout, 0))
                 End With
             End Sub, Ties, "OK", tcs, "OK")
