@@ -198,11 +198,14 @@ Partial Public Class frmTournament
     Public Function OpenExistingTournament()
         Me.CD1Open.InitialDirectory = szTRNDirectory
         ' Presetting FileName to "*.trn" filters the dialog. On cancel the name stays "*.trn",
-        ' which is how the refresh below is skipped.
+        ' which is how the open tournament is kept: its file is replaced and refreshed only when
+        ' a file was picked.
         CD1Open.FileName = "*.trn"
         CD1Open.ShowDialog()
-        txtTourFile.Text = CD1Open.FileName
-        If (CD1Open.FileName <> "*.trn") Then RefreshTournament()
+        If (CD1Open.FileName <> "*.trn") Then
+            txtTourFile.Text = CD1Open.FileName
+            RefreshTournament()
+        End If
         Exit Function
     End Function
 

@@ -95,6 +95,22 @@ Public Class TournamentFileTests
         Assert.StartsWith("You are about to overwrite an original score of 45200 with 1.", Shown(3))
     End Sub
 
+    ' Cancel in File, Open Existing Tournament keeps the open tournament: the next score goes to its file.
+    <Fact>
+    Public Sub CancelledOpenKeepsTheOpenTournament()
+        Dim trn As String = CopyOfExample("Kept")
+        Run(Sub()
+                OpenThroughFileMenu()
+                OpenThroughFileMenu()
+                With MainWindow
+                    Assert.Equal(trn, .txtTourFile.Text)
+                    .cbPlayerName.SelectedItem = "Carol" : .cbMachineName.SelectedItem = "Galaga" : .txtScore.Text = "50000"
+                    .btSubmit.PerformClick()
+                End With
+            End Sub, trn, "Cancel", "Yes")
+        Assert.Equal("Carol||Galaga||50000", File.ReadAllLines(trn)(21))
+    End Sub
+
     ' JOBS 12: the runtime utilities refuse an empty name, a name already used, a player name holding
     ' a machine name, a machine name holding a player name and a missing choice, and leave the file.
     <Fact>
