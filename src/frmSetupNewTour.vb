@@ -25,7 +25,7 @@ Public Class frmSetupNewTour
     If MachineName = "" Then
       MsgBox("Please enter a machine name before adding.")
       txtMachineName.Focus()
-    ElseIf lbMachines.Items.Contains(MachineName) Then
+    ElseIf lbMachines.Items.Contains(MachineName & If(CInt(cbRounds.SelectedItem) > 1, " [R1]", "") & If(cbLowScore.SelectedItem = "Yes", " [Low Score]", "")) Then
       MsgBox("Please enter a machine that does not already exist in your list.")
       txtMachineName.Focus()
     Else
@@ -95,6 +95,8 @@ Public Class frmSetupNewTour
 
     If txtTourName.Text = "" Then
       MsgBox("Please enter a Tournament Name")
+    ElseIf txtTourName.Text.IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 Or InStr(txtTourName.Text, "\") > 0 Then
+      MsgBox("Tournament Name cannot contain a character that is not allowed in a file name.")
     ElseIf lbPlayers.Items.Count = 0 Then
       MsgBox("Please add players")
     ElseIf lbMachines.Items.Count = 0 Then

@@ -53,9 +53,9 @@ Partial Public Class frmTournament
                 iNewMachines = iCurrentMachines - 1  'Subtract the removed machine from the machine count for this tournament
                 PrintLine(8, "MachineCount||" & iNewMachines)
             Else    'We don't care about machine codelines: they're always last
-                ' A line is dropped whenever the removed name appears anywhere in it, not only as
-                ' a whole field.
-                If InStr(szLine, szRemove) > 0 Then 'Block this line
+                ' A line is dropped only when it is the removed name itself or a score row whose
+                ' machine field is that name.
+                If szLine = szRemove Or InStr(szLine, "||" & szRemove & "||") > 0 Then 'Block this line
                 Else
                     PrintLine(8, szLine)
                 End If
@@ -109,14 +109,14 @@ Partial Public Class frmTournament
         FileOpen(8, szTRNDirectory & "TourFileBackup.txt", OpenMode.Output)        'Replace all the contents with the new file
         Do Until EOF(7)
             szLine = LineInput(7)
-            If InStr(szLine, szOldMachine & "||") > 0 Then
-                ' InStr is 1-based, so subtracting 1 gives the length of the text before the old
-                ' name. The old name and everything after it become the new name plus "||0". For
-                ' example, "aaOld||55" becomes "aaNew||0".
-                szLine = szLine.Substring(0, InStr(1, szLine, szOldMachine) - 1) & txtReplacementMachine.Text & "||0"
+            If InStr(szLine, "||" & szOldMachine & "||") > 0 Then
+                ' InStr is 1-based, so adding 1 gives the length of the text through the "||" before
+                ' the old name. The old name and everything after it become the new name plus
+                ' "||0". For example, "aa||Old||55" becomes "aa||New||0".
+                szLine = szLine.Substring(0, InStr(szLine, "||" & szOldMachine & "||") + 1) & txtReplacementMachine.Text & "||0"
             Else
-                ' Lines that hold the old name without "||" are replaced whole by the new name.
-                If InStr(szLine, szOldMachine) > 0 Then  'Replace this line with the new one
+                ' The machine list line that is the old name is replaced whole by the new name.
+                If szLine = szOldMachine Then  'Replace this line with the new one
                     szLine = txtReplacementMachine.Text
                 End If
             End If
@@ -345,12 +345,15 @@ Partial Public Class frmTournament
 
             'Install file data into arraylist
             FileOpen(FileNum, TextFilePath, OpenMode.Input)
+            ' A file that cannot be opened, such as a locked one, leaves here, because EOF would
+            ' then fail on every pass and the loop would never end.
+            If Err.Number <> 0 Then Exit Function
             Do Until EOF(FileNum)
                 strLine = LineInput(FileNum)
                 If strLine = "" And AllowBlanks = False Then
                     Continue Do 'Don't bother even looking at the data
                 End If
-                If ListboxName.Items.Contains(strLine) And AllowDuplicates = False Then
+                If (ListboxName.Items.Contains(strLine) Or alData.Contains(strLine)) And AllowDuplicates = False Then
                     Continue Do 'On the off chance that we DON'T want dupes, check the file and just ignore dupes here
                 Else
                     alData.Add(strLine) 'If it all checks out then go ahead and add it!

@@ -215,40 +215,39 @@ subExit:
         ' The player arrays are read from index 1 to iPlayers. Once a rank matches, GoTo skip
         ' stops the later checks. Ranks above 8, or ranks whose share is 0, produce no line.
         For iIterator = 1 To iPlayers
-            ' If two players share a rank, the later index overwrites this string, so only one of
-            ' them is shown.
+            ' If two players share a rank, each gets a line, as each is paid the full share.
             If aTotalRank(iIterator) = 1 And Val(txtPayout1.Text) > 0 Then
                 ' The payout is pot times share. For example, a pot of 200 with a first-place
                 ' share of .5 gives $100.
-                stFirstPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout1.Text) & vbCrLf
+                stFirstPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout1.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 2 And Val(txtPayout2.Text) > 0 Then
-                stSecondPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout2.Text) & vbCrLf
+                stSecondPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout2.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 3 And Val(txtPayout3.Text) > 0 Then
-                stThirdPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout3.Text) & vbCrLf
+                stThirdPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout3.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 4 And Val(txtPayout4.Text) > 0 Then
-                stFourthPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout4.Text) & vbCrLf
+                stFourthPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout4.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 5 And Val(txtPayout5.Text) > 0 Then
-                stFifthPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout5.Text) & vbCrLf
+                stFifthPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout5.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 6 And Val(txtPayout6.Text) > 0 Then
-                stSixthPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout6.Text) & vbCrLf
+                stSixthPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout6.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 7 And Val(txtPayout7.Text) > 0 Then
-                stSeventhPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout7.Text) & vbCrLf
+                stSeventhPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout7.Text) & vbCrLf
                 GoTo skip
             End If
             If aTotalRank(iIterator) = 8 And Val(txtPayout8.Text) > 0 Then
-                stEighthPlacePlayer = aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout8.Text) & vbCrLf
+                stEighthPlacePlayer &= aPlayerName(iIterator) + ": $" & Val(txtPayoutPot.Text) * Val(txtPayout8.Text) & vbCrLf
 
             End If
 skip:
@@ -319,34 +318,35 @@ subExit:
                                  Optional ByVal strDelimiterType As String = ",")
 
         ' CreateText replaces any existing file with the same name.
-        Dim strmDataGridView As IO.StreamWriter = System.IO.File.CreateText(Path:=strExportFileName)
-        Dim strDelimiter As String = strDelimiterType
-        ' This is the last column index. A grid with no columns gives -1, and each row then
-        ' becomes an empty line.
-        Dim iDGCols As Integer = DataGridView.Columns.Count - 1
-        Dim strWriteLine As String = ""
+        Using strmDataGridView As IO.StreamWriter = System.IO.File.CreateText(Path:=strExportFileName)
+            Dim strDelimiter As String = strDelimiterType
+            ' This is the last column index. A grid with no columns gives -1, and each row then
+            ' becomes an empty line.
+            Dim iDGCols As Integer = DataGridView.Columns.Count - 1
+            Dim strWriteLine As String = ""
 
-        If blnWriteColumnHeaderNames = True Then
-            For C As Integer = 0 To iDGCols
-                'Only a comma if there are columns after first column in DataGridView
-                strWriteLine += Replace(DataGridView.Columns(C).Name, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
+            If blnWriteColumnHeaderNames = True Then
+                For C As Integer = 0 To iDGCols
+                    'Only a comma if there are columns after first column in DataGridView
+                    strWriteLine += Replace(DataGridView.Columns(C).Name, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
+                Next
+                strmDataGridView.WriteLine(strWriteLine)
+            End If
+            'Write rows to File
+            For r As Integer = 0 To DataGridView.Rows.Count - 1
+                'Reset strWriteLine
+                strWriteLine = ""
+                'For Each cell In r - Add delimiter to end of value
+                For C As Integer = 0 To iDGCols
+                    'Only a comma if cell value being read is not last one in row
+                    strWriteLine += Replace(DataGridView.Rows(r).Cells(C).Value, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
+                Next
+                'We are done with line -> Onto next line (row)
+                strmDataGridView.WriteLine(strWriteLine)
             Next
-            strmDataGridView.WriteLine(strWriteLine)
-        End If
-        'Write rows to File
-        For r As Integer = 0 To DataGridView.Rows.Count - 1
-            'Reset strWriteLine
-            strWriteLine = ""
-            'For Each cell In r - Add delimiter to end of value
-            For C As Integer = 0 To iDGCols
-                'Only a comma if cell value being read is not last one in row
-                strWriteLine += Replace(DataGridView.Rows(r).Cells(C).Value, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
-            Next
-            'We are done with line -> Onto next line (row)
-            strmDataGridView.WriteLine(strWriteLine)
-        Next
-        'Close StreamWriter
-        strmDataGridView.Close()
+            'Close StreamWriter
+            strmDataGridView.Close()
+        End Using
     End Function
 
     Public Function StartTicker()

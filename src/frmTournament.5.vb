@@ -29,8 +29,8 @@ Partial Public Class frmTournament
             Return Nothing
         End If
 
-        ' IsNumeric also accepts forms such as thousands separators. The raw text, not a parsed
-        ' number, is what gets written to the file.
+        ' IsNumeric also accepts forms such as thousands separators, so the score is parsed with
+        ' CLng below, and that number, not the raw text, is what gets written to the file.
         If IsNumeric(txtScore.Text) = False Then
             MsgBox("Please enter only numbers in the score field.")
             Return Nothing
@@ -46,9 +46,10 @@ Partial Public Class frmTournament
             Return Nothing
         End If
 
+        Dim lScore As Long = CLng(txtScore.Text)
         If cbScoreValidation.Checked Then
             ' The "#,###" format groups digits, e.g. 1234567 shows as 1,234,567.
-            If MsgBox("Are you sure you would like to submit the following score?" & vbCrLf & vbCrLf & "Player: " & cbPlayerName.SelectedItem & vbCrLf & "Score:  " & Format(Val(txtScore.Text), "#,###"), MsgBoxStyle.YesNo) = vbNo Then
+            If MsgBox("Are you sure you would like to submit the following score?" & vbCrLf & vbCrLf & "Player: " & cbPlayerName.SelectedItem & vbCrLf & "Score:  " & Format(lScore, "#,###"), MsgBoxStyle.YesNo) = vbNo Then
                 Return Nothing
             End If
         End If
@@ -82,10 +83,10 @@ Partial Public Class frmTournament
                 If (cbScoreOverwiteWarning.Checked = True) And (strOriginalScore <> "0") Then
                     If MsgBox("You are about to overwrite an original score of " & strOriginalScore & " with " & txtScore.Text & "." & vbCrLf & vbCrLf & "Do you want to continue?", MsgBoxStyle.YesNo) = vbNo Then
                     Else
-                        strTestLine = cbPlayerName.SelectedItem & "||" & cbMachineName.SelectedItem & "||" & txtScore.Text
+                        strTestLine = cbPlayerName.SelectedItem & "||" & cbMachineName.SelectedItem & "||" & lScore
                     End If
                 Else
-                    strTestLine = cbPlayerName.SelectedItem & "||" & cbMachineName.SelectedItem & "||" & txtScore.Text
+                    strTestLine = cbPlayerName.SelectedItem & "||" & cbMachineName.SelectedItem & "||" & lScore
                 End If
             End If
             ' Every line is written back, matched or not. If no line has this player and machine,
@@ -142,12 +143,12 @@ Partial Public Class frmTournament
         'Repairs a potentially corrupted .trn file and makes a tournament file which can be opened in the program.
         Dim lFileNumber As Integer = FreeFile()
         Dim szLineFromFile As String = ""
-        FileOpen(lFileNumber, txtTourFile.Text, OpenMode.Input)
+        FileOpen(lFileNumber, szRepairTrnFilePath, OpenMode.Input)
 
         'Each time we get a new line, we cascade down through a series of tests
         'to see exactly what we're looking at
-        szLineFromFile = LineInput(lFileNumber)
         Do While Not EOF(lFileNumber)
+            szLineFromFile = LineInput(lFileNumber)
             Dim szData As String
             ' The tests run in order and match the key anywhere in the line, so the first key
             ' found wins.
@@ -172,7 +173,6 @@ Partial Public Class frmTournament
                 MsgBox(lMachineCount)
 
             End If
-            szLineFromFile = LineInput(lFileNumber)
         Loop
 
         FileClose(lFileNumber)
@@ -397,9 +397,8 @@ Err_Error:
             Exit Sub
         End If
 
-        FolderBrowser.ShowDialog()
-
-        ' An empty path means no folder was chosen.
+        ' A cancelled dialog, or an empty path, means no folder was chosen.
+        If FolderBrowser.ShowDialog() <> DialogResult.OK Then Exit Sub
         If FolderBrowser.SelectedPath = "" Then Exit Sub
 
         ' The file name is appended directly, so the folder must end with a backslash.

@@ -335,7 +335,7 @@ ContinueTourneyFunction:
                 ' The row is cut to 70 characters so every answer line ends at the same column in
                 ' monospaced Courier. For example "Pinball" (7) plus ":" is followed by 62
                 ' underscores. A name longer than 69 characters is truncated.
-                sTemp = aMachineName(i) & ":_________________________________________________________________________________"
+                sTemp = aMachineList(i) & ":_________________________________________________________________________________"
                 sTemp = sTemp.Substring(0, 70)
                 PrintLine(iFree, "\fs20 " & sTemp & " \line\line\line")
                 i = i + 1

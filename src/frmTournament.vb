@@ -34,6 +34,7 @@ Partial Public Class frmTournament
         Return True
 ErrHandler:
         MsgBox("There was an error communicating with your BetaBrite Sign.  Please check the connections and the COM Port and try again.")
+        If bb IsNot Nothing Then bb.Close()
         ' On failure the enabled box is unchecked, so later updates return early instead of using
         ' the sign.
         cbBetaBriteEnabled.Checked = False
@@ -107,6 +108,7 @@ ErrHandler:
         ' error was raised.
         If Err.Number <> 0 Then
             MsgBox("There was an error writing to the BetaBrite Sign.  Please check all connections and settings and try again." & vbNewLine & vbNewLine & Err.Description)
+            bb.Close()
         End If
     End Function
 
@@ -258,7 +260,7 @@ ErrHandler:
                     szTemp = "MachineCount||" & CStr(iNewMachines + 1)
                 ElseIf InStr(szTemp, "///TourData") > 0 Then
                     PrintLine(12, txtNewMachine.Text)
-                ElseIf InStr(szTemp, aMachineName(iMachines)) > 1 Then
+                ElseIf InStr(szTemp, "||" & aMachineName(iMachines) & "||") > 0 Then
                     PrintLine(12, szTemp)
                     ' The text up to the first "||" is the player name, e.g. "Ann||Galaga||500"
                     ' gives "Ann||NewMachine||0".

@@ -159,7 +159,7 @@ Public Class ScoringTests
 
     ' JOBS 11: each paid place gets its share of the pot, in the Payout column of Standings and in
     ' the payout results from the button and from the View menu; shares that do not add up to 1
-    ' are refused with their sum.
+    ' are refused with their sum; players tied at a paid place are each listed.
     <Fact>
     Public Sub PayoutsGoToThePaidPlaces()
         Run(Sub()
@@ -173,10 +173,13 @@ Public Class ScoringTests
                     .TournamentPayoutResultsToolStripMenuItem.PerformClick()
                     .txtPayout3.Text = "0"
                     .TournamentPayoutResultsToolStripMenuItem.PerformClick()
+                    .txtPayout5.Text = ".1"
+                    .TournamentPayoutResultsToolStripMenuItem.PerformClick()
                 End With
             End Sub, Ties)
         Dim results As String = "House Payout: $100" & vbCrLf & vbCrLf & "Ben: $500" & vbCrLf & "Ann: $300" & vbCrLf & "Dee: $100" & vbCrLf
-        Assert.Equal({results, results, "Please correct the payout percentages on the options tab.  Percentages should be entered as decimals (example .10) and should add up to 1 or 100%.  Your percentages add up to 0.9."}, Shown)
+        Assert.Equal({results, results, "Please correct the payout percentages on the options tab.  Percentages should be entered as decimals (example .10) and should add up to 1 or 100%.  Your percentages add up to 0.9.",
+                      "House Payout: $100" & vbCrLf & vbCrLf & "Ben: $500" & vbCrLf & "Ann: $300" & vbCrLf & "Cal: $100" & vbCrLf & "Eve: $100" & vbCrLf}, Shown)
     End Sub
 
     ' JOBS 19: View, Options and View, Runtime Utilities switch the main tab.

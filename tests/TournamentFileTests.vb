@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class TournamentFileTests
     ' JOBS 2: File, New Tournament: entries with their checks, then Start Tournament writes the file
-    ' and opens it in the main window; the same name is refused the next time.
+    ' and opens it in the main window; a name with a slash and the same name the next time are refused.
     <Fact>
     Public Sub NewTournamentWritesTheFileAndOpensIt()
         Dim trn As String = Folder & "2026-12-01-Winter Open.trn"
@@ -27,6 +27,8 @@ Public Class TournamentFileTests
                         .txtMachineName.Text = name
                         .btAddMachine.PerformClick()
                     Next
+                    .txtTourName.Text = "Winter/Open"
+                    .Button1.PerformClick()
                     .txtTourName.Text = "Winter Open"
                     .dtpTourDate.Value = New Date(2026, 12, 1)
                     .Button1.PerformClick()
@@ -39,10 +41,11 @@ Public Class TournamentFileTests
                 End With
             End Sub)
         Assert.Equal({"Please enter a player name before adding.", "Please enter a player that does not already exist in your list.", "Please enter a machine name before adding.",
-                      "Please enter a machine that does not already exist in your list.", "Tournament Name already exists.  Please enter a new tournament name."}, Shown)
+                      "Please enter a machine that does not already exist in your list.", "Tournament Name cannot contain a character that is not allowed in a file name.", "Tournament Name already exists.  Please enter a new tournament name."}, Shown)
     End Sub
 
-    ' JOBS 3: the setup window's lists are exported to a text file and imported from one.
+    ' JOBS 3: the setup window's lists are exported to a text file and imported from one; a locked
+    ' file is passed over.
     <Fact>
     Public Sub PlayerAndMachineListsExportAndImport()
         Dim players As String = Folder & "players.txt"
@@ -55,15 +58,18 @@ Public Class TournamentFileTests
                 SetupWindow.lbPlayers.Items.Clear()
                 SetupWindow.lbPlayers.Items.AddRange({"Kim", "Lee"})
                 SetupWindow.bExportPlayerList.PerformClick()
+                Using locked As New FileStream(machines, FileMode.Open, FileAccess.Read, FileShare.None)
+                    SetupWindow.bImportMachineList.PerformClick()
+                End Using
                 SetupWindow.bImportMachineList.PerformClick()
                 Assert.Equal({"Defender", "Robotron"}, SetupWindow.lbMachines.Items.Cast(Of String)())
-            End Sub, players, "OK", machines)
+            End Sub, players, "OK", machines, machines)
         Assert.Equal({"Kim", "Lee"}, File.ReadAllLines(players))
         Assert.Equal({"Export Sucessful."}, Shown)
     End Sub
 
     ' JOBS 5: a score is checked, confirmed, written through the backup file and shown, and the next
-    ' machine is selected; a nonzero score is kept when the overwrite is refused; a click in the
+    ' machine is selected; a score with thousands separators is stored whole; a nonzero score is kept when the overwrite is refused; a click in the
     ' score grid and the Enter key reach the same submit.
     <Fact>
     Public Sub SubmitScoreRewritesTheFile()
@@ -73,7 +79,7 @@ Public Class TournamentFileTests
                 With MainWindow
                     .txtScore.Text = "lots"
                     .btSubmit.PerformClick()
-                    .cbPlayerName.SelectedItem = "Carol" : .cbMachineName.SelectedItem = "Galaga" : .txtScore.Text = "50000"
+                    .cbPlayerName.SelectedItem = "Carol" : .cbMachineName.SelectedItem = "Galaga" : .txtScore.Text = "50,000"
                     .btSubmit.PerformClick()
                     Assert.Equal(50000L, .dgScores.Rows(2).Cells(2).Value)
                     Assert.Equal("Joust [Low Score]", .cbMachineName.SelectedItem)
@@ -145,7 +151,8 @@ Public Class TournamentFileTests
     End Sub
 
     ' How each utility rewrites the file: counts, lists, and one score row per player and machine in
-    ' the order the file is read back; each says what it did.
+    ' the order the file is read back, a machine whose name lies inside another's left alone; each
+    ' says what it did.
     <Fact>
     Public Sub RuntimeUtilitiesRewriteTheFileInReadOrder()
         Dim trn As String = CopyOfExample("Utilities")
@@ -155,24 +162,26 @@ Public Class TournamentFileTests
                 With MainWindow
                     .txtNewPlayer.Text = "Erin"
                     .btAddPlayer.PerformClick()
-                    .txtNewMachine.Text = "Tempest"
-                    .bAddMachine.PerformClick()
-                    .cbOriginalMachine.SelectedItem = "Centipede" : .txtReplacementMachine.Text = "Defender"
+                    For Each name In {"Joust", "Galaga II"}
+                        .txtNewMachine.Text = name
+                        .bAddMachine.PerformClick()
+                    Next
+                    .cbOriginalMachine.SelectedItem = "Joust" : .txtReplacementMachine.Text = "Defender"
                     .bReplace.PerformClick()
                     .cbOriginalMachine.SelectedItem = "Galaga"
                     .Button5.PerformClick()
                     .cbRemovePlayer.SelectedItem = "Bob"
                     .btRemovePlayer.PerformClick()
                     Assert.Equal({"Alice", "Carol", "Dave", "Erin"}, .cbPlayerName.Items.Cast(Of String)())
-                    Assert.Equal({"Defender", "Joust [Low Score]", "Tempest"}, .cbMachineName.Items.Cast(Of String)())
+                    Assert.Equal({"Centipede", "Defender", "Galaga II", "Joust [Low Score]"}, .cbMachineName.Items.Cast(Of String)())
                     Assert.Equal(2750L, .dgScores.Rows(1).Cells(2).Value)
                 End With
-            End Sub, trn, "OK", "OK", "OK", "Yes", "OK", "Yes", "OK")
-        Assert.Equal({"TournamentName||Fenmenix's Example Tournament", "TournamentDate||2010-10-26", "PlayerCount||4", "MachineCount||3", "///PlayerList", "Alice", "Carol", "Dave", "Erin",
-                      "///MachineList", "Defender", "Joust [Low Score]", "Tempest", "///TourData",
-                      "Alice||Defender||0", "Alice||Joust [Low Score]||3200", "Alice||Tempest||0", "Carol||Defender||0", "Carol||Joust [Low Score]||2750", "Carol||Tempest||0",
-                      "Dave||Defender||0", "Dave||Joust [Low Score]||0", "Dave||Tempest||0", "Erin||Defender||0", "Erin||Joust [Low Score]||0", "Erin||Tempest||0"}, File.ReadAllLines(trn))
-        Assert.Equal({"Erin has been added to the current tournament.", "Tempest has been added to the current tournament.", "Centipede has been replaced by Defender.",
+            End Sub, trn, "OK", "OK", "OK", "OK", "Yes", "OK", "Yes", "OK")
+        Assert.Equal({"TournamentName||Fenmenix's Example Tournament", "TournamentDate||2010-10-26", "PlayerCount||4", "MachineCount||4", "///PlayerList", "Alice", "Carol", "Dave", "Erin",
+                      "///MachineList", "Centipede", "Joust [Low Score]", "Defender", "Galaga II", "///TourData",
+                      "Alice||Centipede||45200", "Alice||Joust [Low Score]||3200", "Alice||Defender||0", "Alice||Galaga II||0", "Carol||Centipede||52750", "Carol||Joust [Low Score]||2750", "Carol||Defender||0", "Carol||Galaga II||0",
+                      "Dave||Centipede||29100", "Dave||Joust [Low Score]||0", "Dave||Defender||0", "Dave||Galaga II||0", "Erin||Centipede||0", "Erin||Joust [Low Score]||0", "Erin||Defender||0", "Erin||Galaga II||0"}, File.ReadAllLines(trn))
+        Assert.Equal({"Erin has been added to the current tournament.", "Joust has been added to the current tournament.", "Galaga II has been added to the current tournament.", "Joust has been replaced by Defender.",
                       "Galaga has been Removed from the tournament.", "Bob has been removed from the current tournament."}, Shown.Where(Function(m) m.Contains(" has been ")))
     End Sub
 
