@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Xml.XPath
-Imports BetaBriteLib
+Imports BetaBrite
 
 Partial Public Class frmTournament
     Inherits System.Windows.Forms.Form
