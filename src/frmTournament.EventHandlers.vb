@@ -591,7 +591,7 @@ Err_Error:
 
     Private Sub txtBetaBritePort_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBetaBritePort.ValueChanged
         'Com Port Selection
-        iComPort = Convert.ToInt32(txtBetaBritePort.Value)
+        iComPort = txtBetaBritePort.Value
     End Sub
     Private Sub cbBetaBriteEnabled_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbBetaBriteEnabled.CheckedChanged
         If cbBetaBriteEnabled.Checked Then

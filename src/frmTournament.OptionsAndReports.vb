@@ -102,7 +102,7 @@ Partial Public Class frmTournament
             ' The extra 10 ms keeps Interval above zero, which Timer requires even when 0 seconds
             ' is entered. For example 15 seconds gives 15010.
             tBetaBriteDelay.Interval = (i * 1000) + 10
-            MsgBox("The Display Delay Time is now set to " & CStr(Val(txtBetaBriteDelay.Text)) & " seconds.")
+            MsgBox("The Display Delay Time is now set to " & Val(txtBetaBriteDelay.Text) & " seconds.")
         Else
             MsgBox("Please enter a positive number and press the set button again")
         End If
@@ -285,9 +285,9 @@ badFont:
                 ' Two machines fit on each page. After an even-numbered machine a page break is
                 ' written, and after an odd one a block of spacer lines. The last machine gets
                 ' neither, so no blank page follows. With 3 machines: spacer, page break, nothing.
-                If CBool(i Mod 2 = 0) And Not i = iMachineListCount Then
+                If i Mod 2 = 0 And Not i = iMachineListCount Then
                     PrintLine(iFree, "\page")
-                ElseIf Not CBool(i Mod 2 = 0) And Not i = iMachineListCount Then
+                ElseIf Not i Mod 2 = 0 And Not i = iMachineListCount Then
                     PrintLine(iFree, "\fs28\line\line\line\line\line\line\line\line\line\line\line\line\line")
                 End If
                 i = i + 1

@@ -193,7 +193,7 @@ ErrHandler:
                     ' "PlayerCount||" is 13 characters, so the rest is the count, e.g.
                     ' "PlayerCount||7" becomes "PlayerCount||8".
                     iNewPlayers = Val(szTemp.Substring(13, szTemp.Length - 13))
-                    szTemp = "PlayerCount||" & CStr(iNewPlayers + 1)
+                    szTemp = "PlayerCount||" & iNewPlayers + 1
                 End If
                 ' The new player name goes just before the "///MachineList" marker, which puts it
                 ' last in the player list.
@@ -257,7 +257,7 @@ ErrHandler:
                     ' "MachineCount||" is 14 characters, so the rest is the count, e.g.
                     ' "MachineCount||4" becomes "MachineCount||5".
                     iNewMachines = Val(szTemp.Substring(14, szTemp.Length - 14))
-                    szTemp = "MachineCount||" & CStr(iNewMachines + 1)
+                    szTemp = "MachineCount||" & iNewMachines + 1
                 ElseIf InStr(szTemp, "///TourData") > 0 Then
                     PrintLine(12, txtNewMachine.Text)
                 ElseIf InStr(szTemp, "||" & aMachineName(iMachines) & "||") > 0 Then
@@ -301,7 +301,7 @@ ErrHandler:
                 szTemp = LineInput(11)
                 If InStr(szTemp, "PlayerCount||") > 0 Then
                     iNewPlayers = Val(szTemp.Substring(13, szTemp.Length - 13))
-                    szTemp = "PlayerCount||" & CStr(iNewPlayers - 1)
+                    szTemp = "PlayerCount||" & iNewPlayers - 1
                     PrintLine(12, szTemp)
                 ElseIf szTemp = cbRemovePlayer.SelectedItem Then
                     'sloppy fix for quirky bug
