@@ -149,28 +149,20 @@ Partial Public Class frmTournament
         'to see exactly what we're looking at
         Do While Not EOF(lFileNumber)
             szLineFromFile = LineInput(lFileNumber)
-            Dim szData As String
             ' The tests run in order and match the key anywhere in the line, so the first key
             ' found wins.
             If InStr(szLineFromFile, "TournamentName||") > 0 Then
-                szData = ReturnDataAfterFirstSeparator(szLineFromFile)
-                MsgBox(szData)
+                MsgBox(ReturnDataAfterFirstSeparator(szLineFromFile))
 
             ElseIf InStr(szLineFromFile, "TournamentDate||") > 0 Then
-                Dim szData2 As String
-                szData2 = ReturnDataAfterFirstSeparator(szLineFromFile)
-                MsgBox(szData2)
+                MsgBox(ReturnDataAfterFirstSeparator(szLineFromFile))
             ElseIf InStr(szLineFromFile, "PlayerCount||") > 0 Then
-                Dim lPlayerCount As Integer
                 ' Val gives 0 for non-numeric text instead of raising an error, so a damaged count
                 ' becomes 0.
-                lPlayerCount = CInt(Val(ReturnDataAfterFirstSeparator(szLineFromFile)))
-                MsgBox(lPlayerCount)
+                MsgBox(CInt(Val(ReturnDataAfterFirstSeparator(szLineFromFile))))
 
             ElseIf InStr(szLineFromFile, "MachineCount||") > 0 Then
-                Dim lMachineCount As Integer
-                lMachineCount = CInt(Val(ReturnDataAfterFirstSeparator(szLineFromFile)))
-                MsgBox(lMachineCount)
+                MsgBox(CInt(Val(ReturnDataAfterFirstSeparator(szLineFromFile))))
 
             End If
         Loop
@@ -183,13 +175,11 @@ Partial Public Class frmTournament
     Public Function ReturnDataAfterFirstSeparator(ByVal szSearchLine As String) As String
         'Grabs trailing data 
         Dim lSearchPos As Integer = InStr(szSearchLine, "||") + 1
-        Dim szReturnValue As String = ""
         ' InStr returns 0 when the separator is missing, which makes lSearchPos 1. That case
         ' returns an empty string.
         If lSearchPos > 1 Then
             'Found the first occurence of our separator sequence
-            szReturnValue = szSearchLine.Substring(lSearchPos, szSearchLine.Length - lSearchPos)
-            Return szReturnValue
+            Return szSearchLine.Substring(lSearchPos, szSearchLine.Length - lSearchPos)
         Else
             Return ""
         End If

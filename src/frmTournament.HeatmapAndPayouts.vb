@@ -12,8 +12,6 @@ Partial Public Class frmTournament
     Public Function GetHeatmapColor(ByVal iPointValue As Integer, ByVal iTotalPossiblePoints As Integer) As Color
         On Error GoTo subExit
         Dim fPercent As Double
-        Dim iSlider As Integer
-        iSlider = 31
         'Set initial value
         GetHeatmapColor = Color.White
 
@@ -105,14 +103,10 @@ subExit:
 
     Public Function GetHeatmapColorWithOlympic(ByVal iPointValue As Integer, iTotalPossiblePoints As Integer) As Color
         On Error GoTo subExit
-        Dim fPercent As Double
         Dim iPointRank As Integer
         'Set initial value
         GetHeatmapColorWithOlympic = Color.White
 
-        'Calculate percentage
-
-        fPercent = iPointValue / iTotalPossiblePoints
         ' This is the number of points below the maximum. For example, with a total of 20, a value
         ' of 20 gives Gold, 19 gives Silver, 18 gives DarkGoldenrod and anything else gives White.
         iPointRank = iTotalPossiblePoints - iPointValue
@@ -319,7 +313,6 @@ subExit:
 
         ' CreateText replaces any existing file with the same name.
         Using strmDataGridView As IO.StreamWriter = System.IO.File.CreateText(Path:=strExportFileName)
-            Dim strDelimiter As String = strDelimiterType
             ' This is the last column index. A grid with no columns gives -1, and each row then
             ' becomes an empty line.
             Dim iDGCols As Integer = DataGridView.Columns.Count - 1
@@ -328,7 +321,7 @@ subExit:
             If blnWriteColumnHeaderNames = True Then
                 For C As Integer = 0 To iDGCols
                     'Only a comma if there are columns after first column in DataGridView
-                    strWriteLine += Replace(DataGridView.Columns(C).Name, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
+                    strWriteLine += Replace(DataGridView.Columns(C).Name, strDelimiterType, "") & (IIf(C < iDGCols, strDelimiterType, ""))
                 Next
                 strmDataGridView.WriteLine(strWriteLine)
             End If
@@ -339,7 +332,7 @@ subExit:
                 'For Each cell In r - Add delimiter to end of value
                 For C As Integer = 0 To iDGCols
                     'Only a comma if cell value being read is not last one in row
-                    strWriteLine += Replace(DataGridView.Rows(r).Cells(C).Value, strDelimiter, "") & (IIf(C < iDGCols, strDelimiter, ""))
+                    strWriteLine += Replace(DataGridView.Rows(r).Cells(C).Value, strDelimiterType, "") & (IIf(C < iDGCols, strDelimiterType, ""))
                 Next
                 'We are done with line -> Onto next line (row)
                 strmDataGridView.WriteLine(strWriteLine)

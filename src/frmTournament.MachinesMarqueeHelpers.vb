@@ -377,9 +377,6 @@ Partial Public Class frmTournament
     ''' the list twice.
     ''' </summary>
     Public Function ExportListboxToTextFile(Listboxname As ListBox, TextFilePath As String)
-        Dim FileNum As Integer = FreeFile() 'Set up the file to be created/written
-        Dim strLine As String = "" 'The line we're pulling from the configuration file
-
         For Each item In Listboxname.Items
             Call AppendToFile(TextFilePath, item.ToString())
         Next
