@@ -437,7 +437,7 @@ bupClick:
         Dim stripped As String = des
         Dim i As Integer = 0
         For Each thing As String In bad
-            Do Until i = 24
+            Do Until i = bad.Length
                 stripped = Replace(stripped, thing, "")
                 i = i + 1
             Loop
