@@ -111,24 +111,24 @@ Partial Public Class frmTournament
         FileClose(5)
         FileClose(6)
 
-        Dim temp As Integer
-        Dim temp2 As Integer
+        Dim iPlayerIndex As Integer
+        Dim iMachineIndex As Integer
 
         ' Selections are saved before RefreshTournament and restored afterwards by index, not by
         ' name. This relies on both lists keeping the same order.
-        temp = cbPlayerName.SelectedIndex
-        temp2 = cbMachineName.SelectedIndex
+        iPlayerIndex = cbPlayerName.SelectedIndex
+        iMachineIndex = cbMachineName.SelectedIndex
 
         RefreshTournament()
         txtScore.Text = ""
 
-        cbPlayerName.SelectedIndex = temp
+        cbPlayerName.SelectedIndex = iPlayerIndex
 
         'Places user on next machine when submit score is pressed. If at the last machine it stays there.
-        If temp2 + 1 < cbMachineName.Items.Count Then
-            cbMachineName.SelectedIndex = temp2 + 1
+        If iMachineIndex + 1 < cbMachineName.Items.Count Then
+            cbMachineName.SelectedIndex = iMachineIndex + 1
         Else
-            cbMachineName.SelectedIndex = temp2
+            cbMachineName.SelectedIndex = iMachineIndex
         End If
 
         txtScore.Focus()
@@ -141,14 +141,14 @@ Partial Public Class frmTournament
     ''' </summary>
     Public Function RepairTrnFile(ByVal szRepairTrnFilePath As String) As Boolean
         'Repairs a potentially corrupted .trn file and makes a tournament file which can be opened in the program.
-        Dim lFileNumber As Integer = FreeFile()
+        Dim iFileNumber As Integer = FreeFile()
         Dim szLineFromFile As String = ""
-        FileOpen(lFileNumber, szRepairTrnFilePath, OpenMode.Input)
+        FileOpen(iFileNumber, szRepairTrnFilePath, OpenMode.Input)
 
         'Each time we get a new line, we cascade down through a series of tests
         'to see exactly what we're looking at
-        Do While Not EOF(lFileNumber)
-            szLineFromFile = LineInput(lFileNumber)
+        Do While Not EOF(iFileNumber)
+            szLineFromFile = LineInput(iFileNumber)
             ' The tests run in order and match the key anywhere in the line, so the first key
             ' found wins.
             If InStr(szLineFromFile, "TournamentName||") > 0 Then
@@ -167,19 +167,19 @@ Partial Public Class frmTournament
             End If
         Loop
 
-        FileClose(lFileNumber)
+        FileClose(iFileNumber)
 
         'We're finished, so close up shop and get out of here
     End Function
 
     Public Function ReturnDataAfterFirstSeparator(ByVal szSearchLine As String) As String
         'Grabs trailing data 
-        Dim lSearchPos As Integer = InStr(szSearchLine, "||") + 1
-        ' InStr returns 0 when the separator is missing, which makes lSearchPos 1. That case
+        Dim iSearchPos As Integer = InStr(szSearchLine, "||") + 1
+        ' InStr returns 0 when the separator is missing, which makes iSearchPos 1. That case
         ' returns an empty string.
-        If lSearchPos > 1 Then
+        If iSearchPos > 1 Then
             'Found the first occurence of our separator sequence
-            Return szSearchLine.Substring(lSearchPos, szSearchLine.Length - lSearchPos)
+            Return szSearchLine.Substring(iSearchPos, szSearchLine.Length - iSearchPos)
         Else
             Return ""
         End If
@@ -338,7 +338,7 @@ Err_Error:
         ViewPayoutResults()
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomScoring.CheckedChanged
+    Private Sub rbCustomScoring_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCustomScoring.CheckedChanged
         ' Clears the other two options so only one scoring mode stays checked before the custom
         ' file is loaded.
         If rbCustomScoring.Checked = True Then
@@ -409,7 +409,7 @@ Err_Error:
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRemovePlayer.Click
+    Private Sub btRemovePlayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btRemovePlayer.Click
         RemovePlayer()
     End Sub
 
@@ -559,20 +559,20 @@ Err_Error:
             CurrentTickerLine = CurrentTickerLine + 1
         End If
         ' Restarts the character scroll in ScrollTimer1 at the beginning of the new line.
-        i = 1
+        iTickerScrollPosition = 1
         ScrollTimer1.Enabled = True
     End Sub
 
     Private Sub ScrollTimer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScrollTimer1.Tick
         frmStandingsBreakout.txtTicker1.SelectionLength = 0
 
-        ' i is 1-based and SelectionStart is 0-based. Moving the caret one character per tick
-        ' scrolls the text, and the timer stops itself once past the end.
-        If i <= (Len(frmStandingsBreakout.txtTicker1.Text)) Then
-            frmStandingsBreakout.txtTicker1.SelectionStart = (i - 1)
+        ' iTickerScrollPosition is 1-based and SelectionStart is 0-based. Moving the caret one
+        ' character per tick scrolls the text, and the timer stops itself once past the end.
+        If iTickerScrollPosition <= (Len(frmStandingsBreakout.txtTicker1.Text)) Then
+            frmStandingsBreakout.txtTicker1.SelectionStart = (iTickerScrollPosition - 1)
             frmStandingsBreakout.txtTicker1.ScrollToCaret()
             Application.DoEvents()
-            i = i + 1
+            iTickerScrollPosition = iTickerScrollPosition + 1
         Else
             ScrollTimer1.Enabled = False
         End If
@@ -606,7 +606,7 @@ Err_Error:
         UpdateBetaBrite()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bBetaBriteCustomMessageSet.Click
+    Private Sub bBetaBriteCustomMessageSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bBetaBriteCustomMessageSet.Click
         UpdateBetaBrite()
         MsgBox("Custom Message Saved.")
     End Sub

@@ -6,7 +6,7 @@ Partial Public Class frmTournament
 
     Private szLogFile As String
     Dim CurrentTickerLine As Integer
-    Private i As Integer
+    Private iTickerScrollPosition As Integer
 
 
     Public Function GetHeatmapColor(ByVal iPointValue As Integer, ByVal iTotalPossiblePoints As Integer) As Color
@@ -148,26 +148,26 @@ subExit:
 
     Public Function PayoutFormValidation() As Boolean
         On Error GoTo subExit
-        Dim iTotalPercentage As Double
-        Dim iHousePayoutPercent As Double
-        Dim iFirstPayoutPercent As Double
-        Dim iSecondPayoutPercent As Double
-        Dim iThirdPayoutPercent As Double
-        Dim iFourthPayoutPercent As Double
-        Dim iFifthPayoutPercent As Double
-        Dim iSixthPayoutPercent As Double
-        Dim iSeventhPayoutPercent As Double
-        Dim iEighthPayoutPercent As Double
+        Dim fTotalPercentage As Double
+        Dim fHousePayoutPercent As Double
+        Dim fFirstPayoutPercent As Double
+        Dim fSecondPayoutPercent As Double
+        Dim fThirdPayoutPercent As Double
+        Dim fFourthPayoutPercent As Double
+        Dim fFifthPayoutPercent As Double
+        Dim fSixthPayoutPercent As Double
+        Dim fSeventhPayoutPercent As Double
+        Dim fEighthPayoutPercent As Double
         'Get values of each text box.
-        iHousePayoutPercent = Val(txtPayoutHouse.Text)
-        iFirstPayoutPercent = Val(txtPayout1.Text)
-        iSecondPayoutPercent = Val(txtPayout2.Text)
-        iThirdPayoutPercent = Val(txtPayout3.Text)
-        iFourthPayoutPercent = Val(txtPayout4.Text)
-        iFifthPayoutPercent = Val(txtPayout5.Text)
-        iSixthPayoutPercent = Val(txtPayout6.Text)
-        iSeventhPayoutPercent = Val(txtPayout7.Text)
-        iEighthPayoutPercent = Val(txtPayout8.Text)
+        fHousePayoutPercent = Val(txtPayoutHouse.Text)
+        fFirstPayoutPercent = Val(txtPayout1.Text)
+        fSecondPayoutPercent = Val(txtPayout2.Text)
+        fThirdPayoutPercent = Val(txtPayout3.Text)
+        fFourthPayoutPercent = Val(txtPayout4.Text)
+        fFifthPayoutPercent = Val(txtPayout5.Text)
+        fSixthPayoutPercent = Val(txtPayout6.Text)
+        fSeventhPayoutPercent = Val(txtPayout7.Text)
+        fEighthPayoutPercent = Val(txtPayout8.Text)
 
 subExit:
     End Function
@@ -175,7 +175,7 @@ subExit:
     Public Function ViewPayoutResults()
         'Show what the payout values will be based on their percentages.
         Dim iIterator As Integer
-        Dim iTotalPercentage As Double
+        Dim fTotalPercentage As Double
         Dim stFirstPlacePlayer As String = ""
         Dim stSecondPlacePlayer As String = ""
         Dim stThirdPlacePlayer As String = ""
@@ -187,8 +187,8 @@ subExit:
         Dim stHousePayout As String = ""
         ' Val reads only a leading number with a period as the decimal point and gives 0 for text
         ' it cannot read. Fractions are expected here, for example .10 rather than 10.
-        iTotalPercentage = Val(txtPayoutHouse.Text) + Val(txtPayout1.Text) + Val(txtPayout2.Text) + Val(txtPayout3.Text) + Val(txtPayout4.Text) + Val(txtPayout5.Text) + Val(txtPayout6.Text) + Val(txtPayout7.Text) + Val(txtPayout8.Text)
-        iTotalPercentage = FormatNumber(iTotalPercentage, 2)
+        fTotalPercentage = Val(txtPayoutHouse.Text) + Val(txtPayout1.Text) + Val(txtPayout2.Text) + Val(txtPayout3.Text) + Val(txtPayout4.Text) + Val(txtPayout5.Text) + Val(txtPayout6.Text) + Val(txtPayout7.Text) + Val(txtPayout8.Text)
+        fTotalPercentage = FormatNumber(fTotalPercentage, 2)
 
         If ActiveTournament() = False Then
             NoActiveTournamentNotification()
@@ -198,8 +198,8 @@ subExit:
         ' FormatNumber rounds the sum to two decimals, so a float total such as 0.1 + 0.2 + 0.7
         ' that misses 1 by a tiny amount still passes. The comparison with 1 is exact after that
         ' rounding.
-        If iTotalPercentage <> 1 Then
-            MsgBox("Please correct the payout percentages on the options tab.  Percentages should be entered as decimals (example .10) and should add up to 1 or 100%.  Your percentages add up to " & iTotalPercentage & ".")
+        If fTotalPercentage <> 1 Then
+            MsgBox("Please correct the payout percentages on the options tab.  Percentages should be entered as decimals (example .10) and should add up to 1 or 100%.  Your percentages add up to " & fTotalPercentage & ".")
             GoTo subExit
         End If
         stHousePayout = ""
@@ -252,9 +252,9 @@ subExit:
 
     Public Function RecalculatePayoutResults()
         Dim iIterator As Integer
-        Dim iTotalPercentage As Double
-        iTotalPercentage = Val(txtPayoutHouse.Text) + Val(txtPayout1.Text) + Val(txtPayout2.Text) + Val(txtPayout3.Text) + Val(txtPayout4.Text) + Val(txtPayout5.Text) + Val(txtPayout6.Text) + Val(txtPayout7.Text) + Val(txtPayout8.Text)
-        iTotalPercentage = FormatNumber(iTotalPercentage, 2)
+        Dim fTotalPercentage As Double
+        fTotalPercentage = Val(txtPayoutHouse.Text) + Val(txtPayout1.Text) + Val(txtPayout2.Text) + Val(txtPayout3.Text) + Val(txtPayout4.Text) + Val(txtPayout5.Text) + Val(txtPayout6.Text) + Val(txtPayout7.Text) + Val(txtPayout8.Text)
+        fTotalPercentage = FormatNumber(fTotalPercentage, 2)
 
         If ActiveTournament() = False Then
             GoTo subExit
@@ -262,7 +262,7 @@ subExit:
 
         ' When the shares do not total 1, every stored payout is zeroed rather than left stale. No
         ' message is shown here.
-        If iTotalPercentage <> 1 Then
+        If fTotalPercentage <> 1 Then
             Array.Clear(aPayoutDollars, 0, aPayoutDollars.Length)
             GoTo subExit
         End If
@@ -344,7 +344,7 @@ subExit:
 
     Public Function StartTicker()
         ' The timer runs only when there is at least one line. With an empty list the function
-        ' returns before i is reset.
+        ' returns before iTickerScrollPosition is reset.
         If TickerListbox1.Items.Count > 0 Then
             CurrentTickerLine = 2
             ' The first line is shown at once instead of waiting for the first timer tick.
@@ -354,7 +354,7 @@ subExit:
             TickerTimer1.Enabled = False
             Exit Function
         End If
-        i = 1
+        iTickerScrollPosition = 1
         ScrollTimer1.Enabled = True
     End Function
     Public Function StopTicker()

@@ -385,13 +385,13 @@ ContinueTourneyFunction:
                 Dim resultUri As Uri = Nothing
                 Dim sPath As String = szTRNDirectory & strip(TournamentName) & "-" & TimeString & ".csv"
 
-                Dim x
-                x = "You are about to publish your final scores to Scoreboard.example.  You will be given the URL to share your results one time, so please do not lose it or you will have to re-publish your results."
-                x = x & vbNewLine & vbNewLine & "Are you ready to proceed?"
+                Dim szConfirmation As String
+                szConfirmation = "You are about to publish your final scores to Scoreboard.example.  You will be given the URL to share your results one time, so please do not lose it or you will have to re-publish your results."
+                szConfirmation = szConfirmation & vbNewLine & vbNewLine & "Are you ready to proceed?"
 
                 ' Choosing No leaves before anything is written, and the Using block still
                 ' disposes the client.
-                If MsgBox(x, MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+                If MsgBox(szConfirmation, MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
                 subExportDGVToCSV(sPath, frmStandingsBreakout.dgStandingsBreakout, True, ",")
 
@@ -406,11 +406,11 @@ ContinueTourneyFunction:
                 ' bupClick. Only an absolute http or https address is ever passed to
                 ' Process.Start; any other reply is shown as plain text.
                 If pageHtml.Substring(0, 4) = "http" AndAlso Uri.TryCreate(pageHtml.Trim(), UriKind.Absolute, resultUri) AndAlso (resultUri.Scheme = Uri.UriSchemeHttp OrElse resultUri.Scheme = Uri.UriSchemeHttps) Then
-                    Dim pHtml As String
-                    pHtml = InputBox("You have successfully published the tournament results." & vbNewLine & vbNewLine & "Results can be viewed at the link below." & vbNewLine & vbNewLine & "Click OK to open the link now.", "Publish Tournament Results", pageHtml)
+                    Dim szAnswer As String
+                    szAnswer = InputBox("You have successfully published the tournament results." & vbNewLine & vbNewLine & "Results can be viewed at the link below." & vbNewLine & vbNewLine & "Click OK to open the link now.", "Publish Tournament Results", pageHtml)
                     ' InputBox returns "" on Cancel, so Cancel skips opening the link. OK opens
                     ' the parsed resultUri, not whatever text the user left in the box.
-                    If pHtml = "" Then
+                    If szAnswer = "" Then
                     Else
                         Process.Start(resultUri.AbsoluteUri)
                     End If
@@ -430,15 +430,15 @@ bupClick:
     Function NotifyPublish() As Boolean
     End Function
 
-    Function strip(ByVal des As String) As String
+    Function strip(ByVal szText As String) As String
         ' Each listed character, including space, is removed so the name can be used in a file
         ' name. For example "Spring Open #2" becomes "SpringOpen2".
         Dim bad() As String = {"'", ",", "<", ">", ":", "?", """", "{", "[", "}", "]", "`", "~", "@", "#", "$", "%", "^", "&", "*", "+", "=", "|", " "}
-        Dim stripped As String = des
+        Dim stripped As String = szText
         Dim i As Integer = 0
-        For Each thing As String In bad
+        For Each szCharacter As String In bad
             Do Until i = bad.Length
-                stripped = Replace(stripped, thing, "")
+                stripped = Replace(stripped, szCharacter, "")
                 i = i + 1
             Loop
             i = 0

@@ -13,7 +13,7 @@ Partial Public Class frmTournament
     Dim PlayerGamePoints As Integer
     Dim aCustomScoringPoints() As Integer
 
-    Dim iTieIndicator As Boolean
+    Dim bTieIndicator As Boolean
 
     '--------------------------------------------------------------------------------
     Public Function ShutdownApplication()
@@ -259,7 +259,7 @@ Partial Public Class frmTournament
             ' END SCORES IN AUTOMATIC RANK ----------------------------------
 
             'CALCULATE AUTOMATIC TIE FLAGS (On actual rank)
-            iTieIndicator = False
+            bTieIndicator = False
             For j = 1 To iMachines
                 For i = 1 To iPlayers
                     aTie(j, i) = False
